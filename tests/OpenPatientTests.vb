@@ -18,32 +18,32 @@ Public Class OpenPatientTests
 
     <Fact>
     Public Async Function OpensAnExistingPatientForAnEmergencyVisit() As Task
-        StorePatient(Site, "3001")
+        StorePatient(Site, "P3001")
         Dim Browser As Browser = Await SignedInBrowser()
-        Dim Page As IHtmlDocument = Await Browser.OpenAsync("/EMR/Registration.aspx?pt_no=3001&Emergency=Y")
+        Dim Page As IHtmlDocument = Await Browser.OpenAsync("/EMR/Registration.aspx?pt_no=P3001&Emergency=Y")
 
         Assert.Equal("Patient Visit", Page.GetElementById("divPatientTitle").TextContent)
-        Assert.Equal("3001", Browser.Field("txtPatientID"))
+        Assert.Equal("P3001", Browser.Field("txtPatientID"))
         For Each Expected As KeyValuePair(Of String, String) In StoredPatientFields
             Assert.True(Expected.Value = Browser.Field(Expected.Key), $"{Expected.Key}: {Browser.Field(Expected.Key)}")
         Next
         Assert.True(Browser.IsChecked("chkEmergency"))
         Assert.Contains("SetAge('20/04/1985');", Browser.Html)
-        Assert.Equal("../Img\PatientPhoto\p3001.jpg", Page.GetElementById("imgPhoto").GetAttribute("src"))
+        Assert.Equal("../Img\PatientPhoto\pP3001.jpg", Page.GetElementById("imgPhoto").GetAttribute("src"))
         Dim Grid As String() = Page.QuerySelectorAll("#grdInsurance tr").Skip(1).Select(Function(r) String.Join("|", r.QuerySelectorAll("span").Select(Function(s) s.TextContent))).ToArray
         Assert.Equal({$"Gulf Insurance|Gold Plan|GP-001|31/12/{Date.Today.Year + 1}", $"Oman Care|Silver Plan|SP-002|30/06/{Date.Today.Year + 1}"}, Grid)
     End Function
 
     <Fact>
     Public Async Function BackShowsThePhotoThatTheCaptureStored() As Task
-        StorePatient(Site, "3002")
+        StorePatient(Site, "P3002")
         Dim Browser As Browser = Await SignedInBrowser()
-        Await Browser.OpenAsync("/EMR/Registration.aspx?pt_no=3002")
-        Site.Sql("UPDATE Patient SET PatientPhoto = 'new3002.png' WHERE PT_NO = '3002'")
+        Await Browser.OpenAsync("/EMR/Registration.aspx?pt_no=P3002")
+        Site.Sql("UPDATE Patient SET PatientPhoto = 'newP3002.png' WHERE PT_NO = 'P3002'")
 
         Dim Page As IHtmlDocument = Await Browser.PostBackAsync("btnCloseImgUpload")
 
-        Assert.Equal("../Img\PatientPhoto\new3002.png", Page.GetElementById("imgPhoto").GetAttribute("src"))
+        Assert.Equal("../Img\PatientPhoto\newP3002.png", Page.GetElementById("imgPhoto").GetAttribute("src"))
     End Function
 
     <Fact>
