@@ -237,7 +237,7 @@ Partial Public Class Registration
                 End If
                 txtTPAID.Value = IIf(IsDBNull(dr(0)("TPA_ID")), "", dr(0)("TPA_ID"))
                 txtInsurance.Value = IIf(IsDBNull(dr(0)("POLICYNAME")), "", dr(0)("POLICYNAME"))
-                txtPolicy.Value = IIf(IsDBNull(dtInsurance.Rows(0)("POLICYNAME")), "", dtInsurance.Rows(0)("POLICYNAME"))
+                txtPolicy.Value = IIf(IsDBNull(dr(0)("POLICYNAME")), "", dr(0)("POLICYNAME"))
                 txtPolicyNo.Value = IIf(IsDBNull(dr(0)("INS_POLICYNO")), "", dr(0)("INS_POLICYNO"))
                 txtInsOrganisation.Value = IIf(IsDBNull(dr(0)("INSCOMPANY")), "", dr(0)("INSCOMPANY"))
                 txtMemberID.Value = IIf(IsDBNull(dr(0)("INC_MEMBERID")), "", dr(0)("INC_MEMBERID"))
