@@ -7,7 +7,7 @@ CREATE TABLE MultiHospital (MH_Code TEXT PRIMARY KEY, MH_Name TEXT NOT NULL, MHC
 CREATE TABLE HospitalSettings (WebImagePath TEXT, DefaultPatientType TEXT);
 CREATE TABLE RegistrationSettings (opc_admisschk TEXT NOT NULL DEFAULT 'N');
 
--- Masters whose codes a patient or an insurance is saved with.
+-- Masters whose codes a patient or an insurance is saved with (a policy's TYPE is its one-letter type).
 CREATE TABLE Region (CODE TEXT PRIMARY KEY, NAME TEXT NOT NULL);
 CREATE TABLE Religion (CODE TEXT PRIMARY KEY, NAME TEXT NOT NULL);
 CREATE TABLE Occupation (CODE TEXT PRIMARY KEY, NAME TEXT NOT NULL);
@@ -16,8 +16,9 @@ CREATE TABLE MaritalStatus (CODE TEXT PRIMARY KEY, NAME TEXT NOT NULL);
 CREATE TABLE Organisation (CODE TEXT PRIMARY KEY, NAME TEXT NOT NULL);
 CREATE TABLE SourceOfInformation (CODE TEXT PRIMARY KEY, NAME TEXT NOT NULL);
 CREATE TABLE BloodGroup (CODE TEXT PRIMARY KEY, NAME TEXT NOT NULL);
+CREATE TABLE Nationality (CODE TEXT PRIMARY KEY, NAME TEXT NOT NULL);
 CREATE TABLE InsuranceCompany (CODE TEXT PRIMARY KEY, NAME TEXT NOT NULL);
-CREATE TABLE InsurancePolicy (CODE TEXT PRIMARY KEY, NAME TEXT NOT NULL);
+CREATE TABLE InsurancePolicy (CODE TEXT PRIMARY KEY, NAME TEXT NOT NULL, TYPE TEXT);
 CREATE TABLE InsuranceScheme (CODE TEXT PRIMARY KEY, NAME TEXT NOT NULL);
 CREATE TABLE TPA (CODE TEXT PRIMARY KEY, NAME TEXT NOT NULL);
 
@@ -56,3 +57,8 @@ INSERT INTO Salutation VALUES ('1', 'Mr.'), ('2', 'Mrs.'), ('3', 'Ms.'), ('4', '
 INSERT INTO MultiHospital VALUES ('H1', 'Main Hospital', 'Y');
 INSERT INTO HospitalSettings VALUES ('../Img', 'GEN');
 INSERT INTO RegistrationSettings VALUES ('Y');
+INSERT INTO InsuranceCompany VALUES ('IC1', 'Gulf Insurance'), ('IC2', 'Oman Care');
+INSERT INTO InsurancePolicy VALUES ('PO1', 'Gold Plan', 'F'), ('PO2', 'Silver Plan', 'I');
+INSERT INTO InsuranceScheme VALUES ('SC1', 'Scheme A'), ('SC2', 'Scheme B');
+INSERT INTO TPA VALUES ('TP1', 'NextCare');
+INSERT INTO Organisation VALUES ('OG1', 'Acme Trading');
