@@ -22,12 +22,8 @@ Public Module TestData
         Dim NextYear As String = (Date.Today.Year + 1).ToString
         Site.Sql("INSERT OR IGNORE INTO Region VALUES ('R1', 'Dubai'); INSERT OR IGNORE INTO Religion VALUES ('RL1', 'Islam');
             INSERT OR IGNORE INTO Occupation VALUES ('OC1', 'Engineer'); INSERT OR IGNORE INTO Relation VALUES ('KR1', 'Brother');
-            INSERT OR IGNORE INTO MaritalStatus VALUES ('MS1', 'Married'); INSERT OR IGNORE INTO Organisation VALUES ('OG1', 'Acme Trading');
-            INSERT OR IGNORE INTO SourceOfInformation VALUES ('SI1', 'Newspaper'); INSERT OR IGNORE INTO BloodGroup VALUES ('BG1', 'O+');
-            INSERT OR IGNORE INTO TPA VALUES ('TP1', 'NextCare');
-            INSERT OR IGNORE INTO InsuranceCompany VALUES ('IC1', 'Gulf Insurance'), ('IC2', 'Oman Care');
-            INSERT OR IGNORE INTO InsurancePolicy VALUES ('PO1', 'Gold Plan'), ('PO2', 'Silver Plan');
-            INSERT OR IGNORE INTO InsuranceScheme VALUES ('SC1', 'Scheme A'), ('SC2', 'Scheme B');
+            INSERT OR IGNORE INTO MaritalStatus VALUES ('MS1', 'Married'); INSERT OR IGNORE INTO BloodGroup VALUES ('BG1', 'O+');
+            INSERT OR IGNORE INTO SourceOfInformation VALUES ('SI1', 'Newspaper');
             INSERT INTO Patient (PT_NO, PTD_DATE, PT_CODE, SalutationCode, PTC_PTNAME, PtMiddleName, PTC_SEX, PTD_DOB, PTC_MOBILE,
                 PTC_LOPHONE, PTC_LOADD1, PTC_LOADD2, PTC_LOADD3, FAX, REGIONCODE, PTC_CIVILCARDNO, PTC_EMAIL, PTC_NATIONALITY,
                 NATIONALCODE, PTC_LANGUAGE, SOURCEINFOCODE, RELIGIONCODE, NextOfKin, RELATIONCODE, OccupationCode, PTC_PRADD1,
@@ -40,9 +36,9 @@ Public Module TestData
             INSERT INTO PatientInsurance (PT_NO, INSCODE, POLICYCODE, SCHEMECODE, TPCODE, TPA_ID, INS_POLICYNO, INC_MEMBERID, POC_TYPE,
                 IND_PFDATE, IND_PTO, IND_MAXLIMIT, OP_CONCOPAYMENTPER, OP_COPAYMENTPER, OPN_DEDUCTPER, OPN_PRODEDUCTPER, OP_DEDUCTAMT,
                 OPN_PRODEDUCTAMT) VALUES
-                (@p0, 'IC1', 'PO1', 'SC1', 'TP1', 'T-1', 'GP-001', 'M-1', 'Family', '2026-01-01', @p1 || '-12-31', 5000, 10, 20, 5, 6, 50, 60),
-                (@p0, 'IC2', 'PO2', 'SC2', NULL, NULL, 'SP-002', 'M-2', 'Single', '2026-01-01', @p1 || '-06-30', 3000, 15, 25, 0, 0, 0, 0),
-                (@p0, 'IC1', 'PO1', 'SC1', NULL, NULL, 'OLD-003', 'M-3', 'Single', '2020-01-01', '2021-01-01', 1000, 0, 0, 0, 0, 0, 0)",
+                (@p0, 'IC1', 'PO1', 'SC1', 'TP1', 'T-1', 'GP-001', 'M-1', 'F', '2026-01-01', @p1 || '-12-31', 5000, 10, 20, 5, 6, 50, 60),
+                (@p0, 'IC2', 'PO2', 'SC2', NULL, NULL, 'SP-002', 'M-2', 'I', '2026-01-01', @p1 || '-06-30', 3000, 15, 25, 0, 0, 0, 0),
+                (@p0, 'IC1', 'PO1', 'SC1', NULL, NULL, 'OLD-003', 'M-3', 'I', '2020-01-01', '2021-01-01', 1000, 0, 0, 0, 0, 0, 0)",
             PtNo, NextYear)
     End Sub
 
