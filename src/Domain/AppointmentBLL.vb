@@ -4,7 +4,6 @@ Namespace Cylaza.Mediware.CAS.Domain
 
     ''' <summary>A booking of the appointment part of the hospital program.</summary>
     Public Class AppointmentDto
-        Public Property ApBk_SLNO As Long
         Public Property ApBk_PtName As String
         Public Property ApBk_PtMobile As String
         Public Property ApBk_PtEmail As String
@@ -19,7 +18,6 @@ Namespace Cylaza.Mediware.CAS.Domain
             Dim Bookings As New List(Of AppointmentDto)
             For Each Row As DataRow In Query("SELECT * FROM AppointmentBooking", Nothing, Filter).Rows
                 Bookings.Add(New AppointmentDto With {
-                    .ApBk_SLNO = CLng(Row("ApBk_SLNO")),
                     .ApBk_PtName = Row("ApBk_PtName").ToString,
                     .ApBk_PtMobile = Row("ApBk_PtMobile").ToString,
                     .ApBk_PtEmail = Row("ApBk_PtEmail").ToString,
