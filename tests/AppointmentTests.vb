@@ -14,9 +14,8 @@ Public Class AppointmentTests
     Public Async Function RegistersFromABooking() As Task
         Site.Sql("INSERT INTO AppointmentBooking VALUES (4101, 'Sara Ali', '0559876543', 'sara@example.com', '3', 'Flat 12, Marina'),
                   (4102, 'Other Person', '0500000000', 'other@example.com', '1', 'Elsewhere')")
-        Dim Browser As Browser = Site.NewBrowser()
-        Await Browser.SignInAsync("user1", "H1", "D1")
-        Dim Page As IHtmlDocument = Await Browser.OpenAsync("/EMR/Registration.aspx?bkslno=4101")
+        Dim Browser As Browser = Await Site.OpenSignedInAsync("/EMR/Registration.aspx?bkslno=4101")
+        Dim Page As IHtmlDocument = Browser.Document
 
         Assert.Equal("Patient Registration", Page.GetElementById("divPatientTitle").TextContent)
         Assert.Equal({"Sara Ali", "0559876543", "sara@example.com", "3", "Flat 12, Marina", "GEN"},
@@ -25,9 +24,8 @@ Public Class AppointmentTests
 
     <Fact>
     Public Async Function AnUnknownBookingLeavesTheFormEmpty() As Task
-        Dim Browser As Browser = Site.NewBrowser()
-        Await Browser.SignInAsync("user1", "H1", "D1")
-        Dim Page As IHtmlDocument = Await Browser.OpenAsync("/EMR/Registration.aspx?bkslno=999999")
+        Dim Browser As Browser = Await Site.OpenSignedInAsync("/EMR/Registration.aspx?bkslno=999999")
+        Dim Page As IHtmlDocument = Browser.Document
 
         Assert.Equal("Patient Registration", Page.GetElementById("divPatientTitle").TextContent)
         Assert.Equal({"", "", ""}, {Browser.Field("txtFirstName"), Browser.Field("txtMobile"), Browser.Field("txtEmail")})

@@ -83,6 +83,13 @@ Public Class Browser
         Return CType(Element, IHtmlInputElement).Value
     End Function
 
+    ''' <summary>Asserts each field's value, naming the field that differs.</summary>
+    Public Sub AssertFields(ByVal Expected As IEnumerable(Of KeyValuePair(Of String, String)))
+        For Each Pair As KeyValuePair(Of String, String) In Expected
+            Xunit.Assert.True(Pair.Value = Field(Pair.Key), $"{Pair.Key}: {Field(Pair.Key)}")
+        Next
+    End Sub
+
     Public Function IsChecked(ByVal Id As String) As Boolean
         Return CType(Document.GetElementById(Id), IHtmlInputElement).IsChecked
     End Function

@@ -10,13 +10,6 @@ Public Class InsuranceTests
         Me.Site = Site
     End Sub
 
-    Private Async Function OpenAsync(ByVal PathAndQuery As String) As Task(Of Browser)
-        Dim Browser As Browser = Site.NewBrowser()
-        Await Browser.SignInAsync("clerk", "H1", "D1")
-        Await Browser.OpenAsync(PathAndQuery)
-        Return Browser
-    End Function
-
     ''' <summary>A new insurance as the pickers and the user fill it, with Insurance ticked.</summary>
     Private Shared Function NewInsurance(ByVal PolicyNo As String) As Dictionary(Of String, String)
         Return New Dictionary(Of String, String) From {
@@ -29,7 +22,7 @@ Public Class InsuranceTests
     <Fact>
     Public Async Function AddNewInsuranceShowsEmptyPanes() As Task
         StorePatient(Site, "P3200")
-        Dim Browser As Browser = Await OpenAsync("/EMR/Registration.aspx?pt_no=P3200")
+        Dim Browser As Browser = Await Site.OpenSignedInAsync("/EMR/Registration.aspx?pt_no=P3200")
 
         Dim Page As IHtmlDocument = Await Browser.PostBackAsync("btnAddInsurance")
 
@@ -44,7 +37,7 @@ Public Class InsuranceTests
     <Fact>
     Public Async Function SavesAVisitWithANewInsurance() As Task
         StorePatient(Site, "P3201")
-        Dim Browser As Browser = Await OpenAsync("/EMR/Registration.aspx?pt_no=P3201")
+        Dim Browser As Browser = Await Site.OpenSignedInAsync("/EMR/Registration.aspx?pt_no=P3201")
         Await Browser.PostBackAsync("btnAddInsurance")
 
         Await Browser.PostBackAsync("btnRegistration", NewInsurance("NEW-3201"))
@@ -61,7 +54,7 @@ Public Class InsuranceTests
         Assert.Contains(Page.QuerySelectorAll("#grdInsurance span"), Function(s) s.TextContent = "NEW-3201")
 
         ' A new patient's insurance is saved for the number the patient gets.
-        Dim Registration As Browser = Await OpenAsync("/EMR/Registration.aspx?Mode=REGISTRATION")
+        Dim Registration As Browser = Await Site.OpenSignedInAsync("/EMR/Registration.aspx?Mode=REGISTRATION")
         Await Registration.PostBackAsync("btnAddInsurance")
         Dim Form As Dictionary(Of String, String) = NewInsurance("NEW-REG")
         For Each Field As KeyValuePair(Of String, String) In New Dictionary(Of String, String) From {
@@ -77,7 +70,7 @@ Public Class InsuranceTests
     <Fact>
     Public Async Function ViewShowsTheChosenInsuranceReadOnly() As Task
         StorePatient(Site, "P3202")
-        Dim Browser As Browser = Await OpenAsync("/EMR/Registration.aspx?pt_no=P3202")
+        Dim Browser As Browser = Await Site.OpenSignedInAsync("/EMR/Registration.aspx?pt_no=P3202")
 
         Await Browser.PostBackAsync("grdInsurance$ctl03$imgViewIns")
 
@@ -86,9 +79,7 @@ Public Class InsuranceTests
             {"txtPolicyNo", "SP-002"}, {"txtMemberID", "M-2"}, {"txtScheme", "Scheme B"}, {"hidScheme", "SC2"}, {"txtInsurType", "I"},
             {"txtInsuValidFrom", "01/01/2026"}, {"txtInsuValidTo", $"30/06/{Date.Today.Year + 1}"}, {"txtOPMaxLimit", "3000"},
             {"txtCoPayPer", "15"}, {"txtCoPayProcPer", "25"}}
-        For Each Field As KeyValuePair(Of String, String) In Expected
-            Assert.True(Field.Value = Browser.Field(Field.Key), $"{Field.Key}: {Browser.Field(Field.Key)}")
-        Next
+        Browser.AssertFields(Expected)
         Assert.Equal("Policy based", Browser.Document.GetElementById("lblSchemeType").TextContent)
         Assert.Contains("$('input, select,  textarea','#Insuretbl').attr('disabled','disabled');", Browser.Html)
 
@@ -100,7 +91,7 @@ Public Class InsuranceTests
     <Fact>
     Public Async Function CloseHidesThePanesAndShowsTheGrid() As Task
         StorePatient(Site, "P3203")
-        Dim Browser As Browser = Await OpenAsync("/EMR/Registration.aspx?pt_no=P3203")
+        Dim Browser As Browser = Await Site.OpenSignedInAsync("/EMR/Registration.aspx?pt_no=P3203")
         Await Browser.PostBackAsync("grdInsurance$ctl03$imgViewIns")
 
         Dim Page As IHtmlDocument = Await Browser.PostBackAsync("btnCloseInsurances")
@@ -119,7 +110,7 @@ Public Class InsuranceTests
             {"txtInsuValidFrom", {"2026-12-01", "Enter Valid Date in DD/MM/YYYY Format"}},
             {"txtInsuValidTo", {"31/02/2030", "Enter Valid Date in DD/MM/YYYY Format"}}}
         For Each Refusal As KeyValuePair(Of String, String()) In Refusals
-            Dim Browser As Browser = Await OpenAsync("/EMR/Registration.aspx?pt_no=P3204")
+            Dim Browser As Browser = Await Site.OpenSignedInAsync("/EMR/Registration.aspx?pt_no=P3204")
             Await Browser.PostBackAsync("btnAddInsurance")
             Dim Form As Dictionary(Of String, String) = NewInsurance("BAD-3204")
             Form(Refusal.Key) = Refusal.Value(0)

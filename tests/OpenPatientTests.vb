@@ -10,23 +10,15 @@ Public Class OpenPatientTests
         Me.Site = Site
     End Sub
 
-    Private Async Function SignedInBrowser() As Task(Of Browser)
-        Dim Browser As Browser = Site.NewBrowser()
-        Await Browser.SignInAsync("user1", "H1", "D1")
-        Return Browser
-    End Function
-
     <Fact>
     Public Async Function OpensAnExistingPatientForAnEmergencyVisit() As Task
         StorePatient(Site, "P3001")
-        Dim Browser As Browser = Await SignedInBrowser()
-        Dim Page As IHtmlDocument = Await Browser.OpenAsync("/EMR/Registration.aspx?pt_no=P3001&Emergency=Y")
+        Dim Browser As Browser = Await Site.OpenSignedInAsync("/EMR/Registration.aspx?pt_no=P3001&Emergency=Y")
+        Dim Page As IHtmlDocument = Browser.Document
 
         Assert.Equal("Patient Visit", Page.GetElementById("divPatientTitle").TextContent)
         Assert.Equal("P3001", Browser.Field("txtPatientID"))
-        For Each Expected As KeyValuePair(Of String, String) In StoredPatientFields
-            Assert.True(Expected.Value = Browser.Field(Expected.Key), $"{Expected.Key}: {Browser.Field(Expected.Key)}")
-        Next
+        Browser.AssertFields(StoredPatientFields)
         Assert.True(Browser.IsChecked("chkEmergency"))
         Assert.Contains("SetAge('20/04/1985');", Browser.Html)
         Assert.Equal("../Img\PatientPhoto\pP3001.jpg", Page.GetElementById("imgPhoto").GetAttribute("src"))
@@ -37,8 +29,7 @@ Public Class OpenPatientTests
     <Fact>
     Public Async Function BackShowsThePhotoThatTheCaptureStored() As Task
         StorePatient(Site, "P3002")
-        Dim Browser As Browser = Await SignedInBrowser()
-        Await Browser.OpenAsync("/EMR/Registration.aspx?pt_no=P3002")
+        Dim Browser As Browser = Await Site.OpenSignedInAsync("/EMR/Registration.aspx?pt_no=P3002")
         Site.Sql("UPDATE Patient SET PatientPhoto = 'newP3002.png' WHERE PT_NO = 'P3002'")
 
         Dim Page As IHtmlDocument = Await Browser.PostBackAsync("btnCloseImgUpload")
@@ -48,8 +39,8 @@ Public Class OpenPatientTests
 
     <Fact>
     Public Async Function AnUnknownPatientNumberLeavesTheFormEmpty() As Task
-        Dim Browser As Browser = Await SignedInBrowser()
-        Dim Page As IHtmlDocument = Await Browser.OpenAsync("/EMR/Registration.aspx?pt_no=999999")
+        Dim Browser As Browser = Await Site.OpenSignedInAsync("/EMR/Registration.aspx?pt_no=999999")
+        Dim Page As IHtmlDocument = Browser.Document
 
         Assert.Equal("Patient Visit", Page.GetElementById("divPatientTitle").TextContent)
         Assert.Equal("", Browser.Field("txtPatientID"))

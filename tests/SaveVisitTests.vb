@@ -10,13 +10,6 @@ Public Class SaveVisitTests
         Me.Site = Site
     End Sub
 
-    Private Async Function OpenAsync(ByVal PathAndQuery As String) As Task(Of Browser)
-        Dim Browser As Browser = Site.NewBrowser()
-        Await Browser.SignInAsync("clerk", "H1", "D1")
-        Await Browser.OpenAsync(PathAndQuery)
-        Return Browser
-    End Function
-
     ''' <summary>A new patient's form as the user fills it, SetAge having filled the ages.</summary>
     Private Shared Function NewPatient(ByVal FirstName As String) As Dictionary(Of String, String)
         Return New Dictionary(Of String, String) From {
@@ -32,7 +25,7 @@ Public Class SaveVisitTests
     <Fact>
     Public Async Function SavesANewPatientsRegistration() As Task
         StorePatient(Site, "P3100") ' the masters that the codes name
-        Dim Browser As Browser = Await OpenAsync("/EMR/Registration.aspx?Mode=REGISTRATION")
+        Dim Browser As Browser = Await Site.OpenSignedInAsync("/EMR/Registration.aspx?Mode=REGISTRATION")
 
         Await Browser.PostBackAsync("btnRegistration", NewPatient("Yusuf"))
 
@@ -40,9 +33,7 @@ Public Class SaveVisitTests
         Dim Visit As Dictionary(Of String, Object) = Site.Sql("SELECT v.* FROM Visit v JOIN Patient p ON p.PT_NO = v.PT_NO WHERE p.PTC_PTNAME = 'Yusuf'").Single
         Assert.Equal(New Object() {"D1", "H1", "clerk", "N", "Y"}, {Visit("DO_CODE"), Visit("MH_CODE"), Visit("US_CODE"), Visit("VSC_EMERGENCY"), Visit("VSC_TAXREQ")})
         Dim Page As IHtmlDocument = Await Browser.OpenAsync("/EMR/Registration.aspx?pt_no=" & Visit("PT_NO").ToString)
-        For Each Expected As KeyValuePair(Of String, String) In NewPatient("Yusuf").Where(Function(f) Not f.Key.StartsWith("txtAge"))
-            Assert.True(Expected.Value = Browser.Field(Expected.Key), $"{Expected.Key}: {Browser.Field(Expected.Key)}")
-        Next
+        Browser.AssertFields(NewPatient("Yusuf").Where(Function(f) Not f.Key.StartsWith("txtAge")))
         Assert.Equal(Visit("PT_NO").ToString, Browser.Field("txtPatientID"))
         Assert.Equal({"Islam", "O+"}, {Browser.Field("txtReligion"), Browser.Field("txtBloodGroup")})
     End Function
@@ -50,7 +41,7 @@ Public Class SaveVisitTests
     <Fact>
     Public Async Function SavesAnExistingPatientsVisitWithTheTickedInsurance() As Task
         StorePatient(Site, "P3101")
-        Dim Browser As Browser = Await OpenAsync("/EMR/Registration.aspx?pt_no=P3101&bkslno=77&sSerialNo=5&DoCode=D9")
+        Dim Browser As Browser = Await Site.OpenSignedInAsync("/EMR/Registration.aspx?pt_no=P3101&bkslno=77&sSerialNo=5&DoCode=D9")
 
         Await Browser.PostBackAsync("btnRegistration", New Dictionary(Of String, String) From {
             {"chkEmergency", "on"}, {"chkMLC", "on"}, {"chkTaxReqd", Nothing}, {"chkInsurance", "on"}, {"grdInsurance$ctl03$chkSelect", "on"}})
@@ -73,7 +64,7 @@ Public Class SaveVisitTests
             {"Mobile Number cannot be blank", New Dictionary(Of String, String) From {{"txtMobile", ""}}},
             {"Email cannot be blank", New Dictionary(Of String, String) From {{"txtEmail", ""}}}}
         For Each Rule As KeyValuePair(Of String, Dictionary(Of String, String)) In Rules
-            Dim Browser As Browser = Await OpenAsync("/EMR/Registration.aspx?Mode=REGISTRATION")
+            Dim Browser As Browser = Await Site.OpenSignedInAsync("/EMR/Registration.aspx?Mode=REGISTRATION")
             Dim Form As Dictionary(Of String, String) = NewPatient("Refused")
             For Each Change As KeyValuePair(Of String, String) In Rule.Value
                 Form(Change.Key) = Change.Value
@@ -86,11 +77,11 @@ Public Class SaveVisitTests
         Dim NoEmail As Dictionary(Of String, String) = NewPatient("NoEmail")
         NoEmail("txtEmail") = ""
         NoEmail("chkNAEmail") = "on"
-        Await (Await OpenAsync("/EMR/Registration.aspx?Mode=REGISTRATION")).PostBackAsync("btnRegistration", NoEmail)
+        Await (Await Site.OpenSignedInAsync("/EMR/Registration.aspx?Mode=REGISTRATION")).PostBackAsync("btnRegistration", NoEmail)
         Assert.Single(Site.Sql("SELECT * FROM Patient WHERE PTC_PTNAME = 'NoEmail' AND PTC_EMAIL IS NULL"))
 
         StorePatient(Site, "P3102")
-        Dim Visit As Browser = Await OpenAsync("/EMR/Registration.aspx?pt_no=P3102")
+        Dim Visit As Browser = Await Site.OpenSignedInAsync("/EMR/Registration.aspx?pt_no=P3102")
         Await Visit.PostBackAsync("btnRegistration", New Dictionary(Of String, String) From {{"chkInsurance", "on"}})
         Assert.Contains("ShowError('Warning','Select an Insurance Policy.');", Visit.Html)
         Await Visit.PostBackAsync("btnRegistration", New Dictionary(Of String, String) From {{"chkInsurance", Nothing}})
@@ -100,7 +91,7 @@ Public Class SaveVisitTests
 
         StorePatient(Site, "P3103")
         Site.Sql("INSERT INTO Admission (PT_NO, ADD_ADMITDATE) VALUES ('P3103', '2026-01-01')")
-        Dim Admitted As Browser = Await OpenAsync("/EMR/Registration.aspx?pt_no=P3103")
+        Dim Admitted As Browser = Await Site.OpenSignedInAsync("/EMR/Registration.aspx?pt_no=P3103")
         Await Admitted.PostBackAsync("btnRegistration")
         Assert.Contains("ShowError('Warning','Patient admitted');", Admitted.Html)
         Assert.Empty(Site.Sql("SELECT * FROM Visit WHERE PT_NO = 'P3103'"))

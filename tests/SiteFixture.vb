@@ -40,9 +40,7 @@ Public Class SiteFixture
             Next
         End Using
         ' The first signed-in visit makes the database.
-        Dim Browser As Browser = NewBrowser()
-        Browser.SignInAsync("admin", "H1", "D1").Wait()
-        Browser.OpenAsync("/EMR/Registration.aspx").Wait()
+        OpenSignedInAsync("/EMR/Registration.aspx").Wait()
     End Sub
 
     Private Shared Sub CopySite(ByVal Source As String, ByVal Target As String)
@@ -60,6 +58,14 @@ Public Class SiteFixture
 
     Public Function NewBrowser() As Browser
         Return New Browser(BaseUrl)
+    End Function
+
+    ''' <summary>A browser signed in as clerk at hospital H1 for doctor D1, on the page at PathAndQuery.</summary>
+    Public Async Function OpenSignedInAsync(ByVal PathAndQuery As String) As Task(Of Browser)
+        Dim Browser As Browser = NewBrowser()
+        Await Browser.SignInAsync("clerk", "H1", "D1")
+        Await Browser.OpenAsync(PathAndQuery)
+        Return Browser
     End Function
 
     ''' <summary>Runs SQL on the site's database, values as @p0, @p1, ...; gives the rows it returns.</summary>
