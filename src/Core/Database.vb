@@ -17,12 +17,12 @@ Namespace Cylaza.Mediware.CAS.Core
         Private Function Open() As SqliteConnection
             Dim ConnectionString As String = ConfigurationManager.ConnectionStrings("Registration").ConnectionString
             Dim Connection As New SqliteConnection(ConnectionString)
+            Dim AppData As String = Path.Combine(HttpRuntime.AppDomainAppPath, "App_Data")
             SyncLock CreateLock
-                Dim FileName As String = New SqliteConnectionStringBuilder(ConnectionString).DataSource.Replace("|DataDirectory|", Path.Combine(HttpRuntime.AppDomainAppPath, "App_Data") & Path.DirectorySeparatorChar)
-                Dim IsNew As Boolean = Not File.Exists(FileName)
+                Dim IsNew As Boolean = Not File.Exists(New SqliteConnectionStringBuilder(ConnectionString).DataSource.Replace("|DataDirectory|", AppData & Path.DirectorySeparatorChar))
                 Connection.Open()
                 If IsNew Then
-                    Using Command As New SqliteCommand(File.ReadAllText(Path.Combine(HttpRuntime.AppDomainAppPath, "App_Data", "schema.sql")), Connection)
+                    Using Command As New SqliteCommand(File.ReadAllText(Path.Combine(AppData, "schema.sql")), Connection)
                         Command.ExecuteNonQuery()
                     End Using
                 End If
