@@ -400,6 +400,7 @@ Partial Public Class Registration
             LoadPatient()
 
         Catch ex As Exception
+            RunScript("ShowError('Error','" & HttpUtility.JavaScriptStringEncode(ex.Message) & "');")
             Dim GenFunction As New GenFunction
             GenFunction.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
             Return False
@@ -513,7 +514,7 @@ Partial Public Class Registration
     End Function
 
     Public Function IsEmail(ByVal email As String) As Boolean
-        Static r As New Regex("^[_a-z0-9-]+(.[a-z0-9-]+)@[a-z0-9-]+(.[a-z0-9-]+)*(.[a-z]{2,4})$")
+        Static r As New Regex("^[_a-z0-9-]+(\.[a-z0-9-]+)*@[a-z0-9-]+(\.[a-z0-9-]+)*(\.[a-z]{2,})$", RegexOptions.IgnoreCase)
         Return r.IsMatch(email)
     End Function
 
@@ -824,6 +825,7 @@ Partial Public Class Registration
             Return objPatient
 
         Catch ex As Exception
+            RunScript("ShowError('Error','" & HttpUtility.JavaScriptStringEncode(ex.Message) & "');")
             Dim GenFunction As New GenFunction
             GenFunction.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
             Return Nothing
