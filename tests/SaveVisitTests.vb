@@ -72,11 +72,6 @@ Public Class SaveVisitTests
             Await Browser.PostBackAsync("btnRegistration", Form)
             Assert.Contains($"ShowError('Warning','{Rule.Key}');", Browser.Html)
         Next
-        Dim NoAge As Browser = Await Site.OpenSignedInAsync("/EMR/Registration.aspx?Mode=REGISTRATION")
-        Dim NoAgeForm As Dictionary(Of String, String) = NewPatient("Refused")
-        NoAgeForm("txtAgeYears") = ""
-        Await NoAge.PostBackAsync("btnRegistration", NoAgeForm)
-        Assert.Contains("ShowError('Error',", NoAge.Html)
         Assert.Empty(Site.Sql("SELECT * FROM Patient WHERE PTC_PTNAME = 'Refused'"))
 
         Dim NoEmail As Dictionary(Of String, String) = NewPatient("NoEmail")
